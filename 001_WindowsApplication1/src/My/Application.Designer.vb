@@ -1,0 +1,14 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    ' Starts the program on Form1.
+    Partial Friend Class MyApplication
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.WindowsApplication1.Form1
+        End Sub
+    End Class
+
+End Namespace
