@@ -35,11 +35,13 @@ Public Class Form1
         Result1.Text = Result1.Text & Want
 
         ' The opening parentheses number Len-2, one closed per pass here. For "101" in base 2:
-        ' (1*2 + 0)*2 + 1 = 5. Again i ends at the last digit.
+        ' (1*2 + 0)*2 + 1 = 5. With two or more digits i ends at the last digit; a single digit
+        ' has no digit behind it, so its line is just "7 = 7".
         For i = 2 To Len(Num1.Text) - 1
             Result1.Text = Result1.Text & "*" & Base1.SelectedItem & " + " & Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem)) & ")"
         Next
-        Result1.Text = Result1.Text & "*" & Base1.SelectedItem & " + " & Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem)) & " = " & Sum
+        If Len(Num1.Text) > 1 Then Result1.Text = Result1.Text & "*" & Base1.SelectedItem & " + " & Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem))
+        Result1.Text = Result1.Text & " = " & Sum
         Ans1.Text = Sum
 
     End Sub

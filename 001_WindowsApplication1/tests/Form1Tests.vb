@@ -13,6 +13,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub OneDigitNumberHasNoHornerTerm()
+        Convert("7", 1)
+        Assert.Equal("7", Find("Ans1").Text)
+        Assert.Equal(vbCrLf & "7*8^0 = 7" & vbCrLf & vbCrLf & "ホーナー法では" & vbCrLf & vbCrLf & "7 = 7", Find("Result1").Text)
+    End Sub
+
+    <Fact>
     Public Sub NumberKeysFollowTheBase()
         Dim num1 = Find("Num1")
         Assert.True(Passes(num1, "1"c))
