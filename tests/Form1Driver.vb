@@ -47,7 +47,7 @@ Public MustInherit Class Form1Driver
                                 End Sub
         closer.Start()
         Convert("", 0)
-        closer.Stop()
+        closer.Dispose()
         Assert.True(boxShown)
         Assert.Equal("", Find("Ans1").Text)
         Assert.Equal("", Find("Result1").Text)
