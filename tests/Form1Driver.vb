@@ -34,8 +34,8 @@ Public MustInherit Class Form1Driver
         CType(Find("Change1"), Button).PerformClick()
     End Sub
 
-    <Fact>
-    Public Sub EmptyNumberAsksForOneAndConvertsNothing()
+    ' Converts and tells whether a message box came up; it is closed.
+    Protected Function ConvertShowsMessage(ByVal number As String, ByVal baseIndex As Integer) As Boolean
         Dim boxShown As Boolean
         ' The message box is modal; this timer ticks inside its loop and closes it.
         Dim closer As New Timer With {.Interval = 200}
@@ -46,9 +46,14 @@ Public MustInherit Class Form1Driver
                                     Next
                                 End Sub
         closer.Start()
-        Convert("", 0)
+        Convert(number, baseIndex)
         closer.Dispose()
-        Assert.True(boxShown)
+        Return boxShown
+    End Function
+
+    <Fact>
+    Public Sub EmptyNumberAsksForOneAndConvertsNothing()
+        Assert.True(ConvertShowsMessage("", 0))
         Assert.Equal("", Find("Ans1").Text)
         Assert.Equal("", Find("Result1").Text)
     End Sub

@@ -17,7 +17,13 @@ Public Class Form1
         Dim Sum As Integer
         Dim Want As Integer
         Dim i As Integer
-        Sum = Convert.ToInt32(Num1.Text, Int(Base1.SelectedItem))
+        Try
+            Sum = Convert.ToInt32(Num1.Text, Int(Base1.SelectedItem))
+        Catch ex As OverflowException
+            Sum = -1
+        End Try
+        ' Convert.ToInt32 gives a negative number when the 32nd bit is set, as in FFFFFFFF.
+        If Sum < 0 Then MsgBox("2147483647以下の数を入れてください") : Exit Sub
         ' The loop leaves i at Len(Num1.Text), so the line after it writes the last digit with
         ' power 0.
         For i = 1 To Len(Num1.Text) - 1

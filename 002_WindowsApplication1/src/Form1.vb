@@ -14,6 +14,8 @@ Public Class Form1
         Dim t As String
         If Num1.Text = "" Then
             MsgBox("変換したい数を入れてください")
+        ElseIf Val(Num1.Text) > Integer.MaxValue Then
+            MsgBox("2147483647以下の数を入れてください")
         Else
             Result1.Text = vbCrLf
             t = ""
@@ -49,7 +51,7 @@ Public Class Form1
         If d = 0 Then
             myFormat = Space(n - 1) & "0"
         Else
-            myFormat = Strings.Right(Space(n) & Format(d, "######"), n)
+            myFormat = Format(d, "######").PadLeft(n)
         End If
     End Function
 

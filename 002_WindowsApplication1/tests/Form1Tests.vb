@@ -14,6 +14,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub NumberUpToIntegerMaxConvertsAndAboveAsksForLess()
+        Convert("2147483647", 2)
+        Assert.Equal("7FFFFFFF", Find("Ans1").Text)
+        Assert.StartsWith("16 ) 2147483647" & vbCrLf, Find("Result1").Text)
+        Assert.True(ConvertShowsMessage("2147483648", 2))
+        Assert.Equal("7FFFFFFF", Find("Ans1").Text)
+    End Sub
+
+    <Fact>
     Public Sub NumberTakesDigitsAndBackspaceOnly()
         Dim num1 = Find("Num1")
         Assert.True(Passes(num1, "0"c))
