@@ -9,7 +9,7 @@ Public Class Form1
         Base1.SelectedIndex = 0
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change1.Click
+    Private Sub Change1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change1.Click
         If Num1.Text = "" Then MsgBox("変換したい数を入れてください") : Exit Sub
 
         Result1.Text = vbCrLf

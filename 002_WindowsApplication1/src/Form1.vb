@@ -9,7 +9,7 @@ Public Class Form1
         Base1.SelectedIndex = 0
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change1.Click
+    Private Sub Change1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Change1.Click
         Dim n, a, K, n1 As Integer
         Dim t As String
         If Num1.Text = "" Then
