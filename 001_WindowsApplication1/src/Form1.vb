@@ -15,7 +15,7 @@ Public Class Form1
         Result1.Text = vbCrLf
         Ans1.Text = ""
         Dim Sum As Integer
-        Dim Want As Integer
+        Dim Digit As Integer
         Dim i As Integer
         Try
             Sum = Convert.ToInt32(Num1.Text, Int(Base1.SelectedItem))
@@ -27,8 +27,8 @@ Public Class Form1
         ' The loop leaves i at Len(Num1.Text), so the line after it writes the last digit with
         ' power 0.
         For i = 1 To Len(Num1.Text) - 1
-            Want = Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem))
-            Result1.Text = Result1.Text & Want & "*" & Base1.SelectedItem & "^" & Len(Num1.Text) - i & " + "
+            Digit = Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem))
+            Result1.Text = Result1.Text & Digit & "*" & Base1.SelectedItem & "^" & Len(Num1.Text) - i & " + "
         Next
         Result1.Text = Result1.Text & Convert.ToInt32(Mid(Num1.Text, i, 1), Int(Base1.SelectedItem)) & "*" & Base1.SelectedItem & "^0 = " & Sum & vbCrLf
         Result1.Text = Result1.Text & vbCrLf & "ホーナー法では" & vbCrLf & vbCrLf
@@ -37,8 +37,8 @@ Public Class Form1
         For i = 1 To Len(Num1.Text) - 2
             Result1.Text = Result1.Text & "("
         Next
-        Want = Convert.ToInt32(Mid(Num1.Text, 1, 1), Int(Base1.SelectedItem))
-        Result1.Text = Result1.Text & Want
+        Digit = Convert.ToInt32(Mid(Num1.Text, 1, 1), Int(Base1.SelectedItem))
+        Result1.Text = Result1.Text & Digit
 
         ' The opening parentheses number Len-2, one closed per pass here. For "101" in base 2:
         ' (1*2 + 0)*2 + 1 = 5. With two or more digits i ends at the last digit; a single digit
