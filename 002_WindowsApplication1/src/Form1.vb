@@ -23,7 +23,7 @@ Public Class Form1
             basenum.Text = Base1.SelectedItem
             K = Int(Base1.SelectedItem)
             n = Int(Num1.Text)
-            Result1.Text = myFormat(Int(Base1.SelectedItem), 2) & " ) " & myFormat(Int(Num1.Text), 4) & vbCrLf & _
+            Result1.Text = myFormat(K, 2) & " ) " & myFormat(n, 4) & vbCrLf & _
                            "    ------" & vbCrLf
             ' The loop runs at least once, so an input of 0 still yields "0".
             Do
